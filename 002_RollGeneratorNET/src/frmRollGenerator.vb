@@ -50,19 +50,19 @@ Partial Public Class frmRollGenerator
         Dim iModifierValue As Integer = Val(txtValue.Text)
 
         If optAdd.Checked Then
-            eModifier = ModifierType.Plus
+            eModifier = ModifierType.AdditionModifier
         ElseIf optSubtract.Checked Then
-            eModifier = ModifierType.Minus
+            eModifier = ModifierType.SubtractionModifier
         ElseIf optMultiply.Checked Then
-            eModifier = ModifierType.Multiply
+            eModifier = ModifierType.MultiplicationModifier
         ElseIf optDivide.Checked Then
             ' A divisor of 0 is replaced by 1 so Divide is not given a zero divisor.
             If iModifierValue = 0 Then
                 iModifierValue = 1
             End If
-            eModifier = ModifierType.Divide
+            eModifier = ModifierType.DivisionModifier
         Else
-            eModifier = ModifierType.none
+            eModifier = ModifierType.NoModifier
         End If
 
         ' Rolls are routed by the selected tab's caption, so renaming a tab changes which roll
