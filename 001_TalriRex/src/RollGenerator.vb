@@ -177,8 +177,8 @@ Public Class RollGenerator
 
     Private Function GetRandom() As Byte
         Dim intR As New Random()
-        ' The upper bound of Next is exclusive, so this returns 0..254.
-        Return CByte(intR.Next(0, 255))
+        ' The upper bound of Next is exclusive, so this returns 0..255.
+        Return CByte(intR.Next(0, 256))
     End Function
     Private Function GetRandomNumber(ByVal noZeros As Boolean) As Integer
         ' Create a byte array to hold the random value. 

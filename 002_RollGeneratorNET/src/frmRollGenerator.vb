@@ -107,7 +107,7 @@ Partial Public Class frmRollGenerator
                 lResult = CType(oRollGenerator.DiceFormula(bDiceQty, bDiceSize, iModifierValue, eModifier), Long)
             Case "Formula"
                 ' check for empty formula
-                If txtFormula.Size.IsEmpty = False Then
+                If txtFormula.Text.Length > 0 Then
                     lResult = CType(oRollGenerator.FormulaParser(txtFormula.Text), Long)
                 End If
             Case "Advanced"

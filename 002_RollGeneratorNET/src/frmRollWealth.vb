@@ -41,8 +41,8 @@ Public Class frmRollWealth
             iStartingWealth = CInt(txtStartingWealth.Text) + CInt(txtWealthBonusForOccupation.Text)
             profRanks = CInt(txtStartingRanksInProfession.Text)
             iRoll = 0
-            ' CInt rounds halves to even, so wisdom 13 gives 2, 15 gives 2, 9 gives 0.
-            iWealthBonusByRank = CInt((CInt(txtWisdomScore.Text) - 10) / 2.0)
+            ' The ability modifier is rounded down, so wisdom 13 gives 1, 15 gives 2, 9 gives -1.
+            iWealthBonusByRank = CInt(Math.Floor((CInt(txtWisdomScore.Text) - 10) / 2.0))
 
             iLevel = CInt(txtStartingCharacterLevel.Text)
             lstWealthRoll.Items.Add(iLevel.ToString() + vbTab + wealth.ToString + vbTab + profRanks.ToString + vbTab + iRoll.ToString + vbTab + CStr(iStartingWealth))
