@@ -8,7 +8,6 @@ Public Class FormulaParserTests
         Assert.Equal(expected, New TalriRex.RollGenerator().FormulaParser(sFormula))
     End Sub
 
-    ' Each Random is seeded from the clock, so new values come as the milliseconds pass.
     <Fact>
     Public Sub SimpleByteGeneratorCanGive255()
         Dim oRollGenerator As New TalriRex.RollGenerator

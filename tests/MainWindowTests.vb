@@ -51,7 +51,9 @@ Public Class MainWindowTests
 
     <Theory>
     <InlineData("", "1", 1, 1)>
+    <InlineData("", "", 0, 0)>
     <InlineData("2", "5", 2, 5)>
+    <InlineData("300", "302", 300, 302)>
     Public Sub RangeRollsFromStartToEnd(ByVal sStart As String, ByVal sEnd As String, ByVal low As Integer, ByVal high As Integer)
         Using frm = Shown()
             frm.txtStart.Text = sStart
@@ -80,6 +82,7 @@ Public Class MainWindowTests
     <Theory>
     <InlineData("2", "d4", 2, 8)>
     <InlineData("", "", 1, 20)>
+    <InlineData("300", "d4", 300, 1200)>
     Public Sub DiceRollSumsTheQuantity(ByVal sQuantity As String, ByVal sSize As String, ByVal low As Integer, ByVal high As Integer)
         Using frm = Shown()
             frm.txtQuantity.Text = sQuantity
@@ -95,6 +98,7 @@ Public Class MainWindowTests
     <InlineData("d%", 1, 100)>
     <InlineData("5-10", 5, 10)>
     <InlineData("7", 7, 7)>
+    <InlineData("0", 0, 0)>
     <InlineData("3d6+2", 5, 20)>
     <InlineData("2d6-1", 1, 11)>
     <InlineData("1d8*2", 2, 16)>

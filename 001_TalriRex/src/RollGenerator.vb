@@ -29,10 +29,9 @@ Public Class RollGenerator
             Case ModifierType.MultiplicationModifier
                 lResult = (lRandom + lStart) * lModifier
             Case ModifierType.DivisionModifier
-                ' "/" produces a Double, and assigning it to Integer rounds half to even: 7/2 =
-                ' 3.5 gives 4, 5/2 = 2.5 gives 2. A zero modifier gives Infinity, which fails the
-                ' Integer conversion.
-                lResult = (lRandom + lStart) / lModifier
+                ' "\" drops the remainder, so odd totals all halve the same way: 7\2 = 3 and 5\2 =
+                ' 2. A zero modifier throws DivideByZeroException.
+                lResult = (lRandom + lStart) \ lModifier
             Case Else
                 lResult = lRandom + lStart
         End Select
@@ -62,7 +61,7 @@ Public Class RollGenerator
             Case ModifierType.MultiplicationModifier
                 lFinal = lResult * lModifier
             Case ModifierType.DivisionModifier
-                lFinal = lResult / lModifier
+                lFinal = lResult \ lModifier
             Case Else
                 lFinal = lResult
         End Select
@@ -106,11 +105,12 @@ Public Class RollGenerator
 
         'Extract the quantity value (the first number in the string)
         iPos = InStr(1, sFormula, sDiceType, vbBinaryCompare)
-        ' For "D6" the left part is empty, Val gives 0, and the quantity then defaults to 1.
+        ' For "D6" the left part is empty, Val gives 0, and the quantity then defaults to 1. A range
+        ' keeps its start, so "0-5" can roll 0 and a bare "0" gives 0.
         lQuantity = Val(Left(sFormula, iPos - 1))
 
         'Get Quantity
-        If lQuantity = 0 Then lQuantity = 1
+        If lQuantity = 0 And sDiceType = "D" Then lQuantity = 1
 
         'Determine the modifier type
         '' BUGFIX: check for "X" and "/" before you decide that it is just a subtraction!
@@ -176,9 +176,9 @@ Public Class RollGenerator
 
 
     Private Function GetRandom() As Byte
-        Dim intR As New Random()
-        ' The upper bound of Next is exclusive, so this returns 0..255.
-        Return CByte(intR.Next(0, 256))
+        ' A new Random seeded from the clock repeats its byte within a millisecond, so the byte
+        ' comes from the same generator as the dice: 0..255.
+        Return CByte(GetRandomNumber(256))
     End Function
     Private Function GetRandomNumber(ByVal noZeros As Boolean) As Integer
         ' Create a byte array to hold the random value. 
@@ -202,6 +202,7 @@ Public Class RollGenerator
         Dim Gen As New RNGCryptoServiceProvider
         ' The array holds five bytes, and ToInt32 reads only the first four.
         Gen.GetBytes(randomNumber)
+        Gen.Dispose()
 
         ' Convert 4 bytes into a 32-bit integer value. 
         intResult = BitConverter.ToInt32(randomNumber, 0)

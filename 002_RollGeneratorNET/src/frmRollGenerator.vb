@@ -69,29 +69,31 @@ Partial Public Class frmRollGenerator
         ' runs; the About tab falls to Case Else.
         Select Case tabRollType.SelectedTab.Text
             Case "Range"
-                ' A Byte holds 0 to 255; a larger start throws OverflowException on assignment.
-                Dim bRangeStart As Byte
+                Dim iRangeStart As Integer
                 Dim iRangeEnd As Integer
 
                 ' range syntax: #-#
                 If txtStart.Text.Length = 0 Then
                     ' An empty start defaults to 1.
-                    bRangeStart = 1
+                    iRangeStart = 1
                 Else
-                    bRangeStart = Val(txtStart.Text)
+                    iRangeStart = Val(txtStart.Text)
                 End If
 
                 iRangeEnd = Val(txtEnd.Text)
 
-                lResult = oRollGenerator.RangeFormula(bRangeStart, iRangeEnd, iModifierValue, eModifier)
+                ' An empty end makes no roll, as an empty formula does.
+                If txtEnd.Text.Length > 0 Then
+                    lResult = oRollGenerator.RangeFormula(iRangeStart, iRangeEnd, iModifierValue, eModifier)
+                End If
             Case "Dice"
-                Dim bDiceQty As Byte
+                Dim iDiceQty As Integer
                 Dim bDiceSize As Byte
 
-                bDiceQty = Val(txtQuantity.Text)
+                iDiceQty = Val(txtQuantity.Text)
                 ' An empty, zero or non-numeric quantity rolls one die.
-                If bDiceQty = 0 Then
-                    bDiceQty = 1
+                If iDiceQty = 0 Then
+                    iDiceQty = 1
                 End If
 
                 If Me.lstDiceSize.SelectedItems.Count > 0 Then
@@ -104,7 +106,7 @@ Partial Public Class frmRollGenerator
                     bDiceSize = 20
                 End If
 
-                lResult = CType(oRollGenerator.DiceFormula(bDiceQty, bDiceSize, iModifierValue, eModifier), Long)
+                lResult = CType(oRollGenerator.DiceFormula(iDiceQty, bDiceSize, iModifierValue, eModifier), Long)
             Case "Formula"
                 ' check for empty formula
                 If txtFormula.Text.Length > 0 Then
@@ -193,5 +195,6 @@ Partial Public Class frmRollGenerator
         Dim frm As New frmRollWealth
 
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class
