@@ -106,14 +106,13 @@ Partial Public Class frmRollGenerator
                     bDiceSize = 20
                 End If
 
-                lResult = CType(oRollGenerator.DiceFormula(iDiceQty, bDiceSize, iModifierValue, eModifier), Long)
+                lResult = oRollGenerator.DiceFormula(iDiceQty, bDiceSize, iModifierValue, eModifier)
             Case "Formula"
                 ' check for empty formula
                 If txtFormula.Text.Length > 0 Then
-                    lResult = CType(oRollGenerator.FormulaParser(txtFormula.Text), Long)
+                    lResult = oRollGenerator.FormulaParser(txtFormula.Text)
                 End If
             Case "Advanced"
-                Dim sDiceDescription As String = "1d6"
                 Dim iDiceQty As Integer = 3
                 Dim ar As New ArrayList
                 Dim lTotal As Integer, iDropAdjust As Integer
@@ -177,7 +176,6 @@ Partial Public Class frmRollGenerator
     Private Sub frmRollGenerator_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim cp As AssemblyCopyrightAttribute = CType(System.Attribute.GetCustomAttribute(System.Reflection.Assembly.GetExecutingAssembly(), GetType(AssemblyCopyrightAttribute)), AssemblyCopyrightAttribute)
         Dim prd As AssemblyProductAttribute = CType(System.Attribute.GetCustomAttribute(System.Reflection.Assembly.GetExecutingAssembly(), GetType(AssemblyProductAttribute)), AssemblyProductAttribute)
-        Dim ver As AssemblyVersionAttribute = CType(System.Attribute.GetCustomAttribute(System.Reflection.Assembly.GetExecutingAssembly(), GetType(AssemblyVersionAttribute)), AssemblyVersionAttribute)
 
         Me.lblCopyright.Text = "Copyright " + cp.Copyright
         Me.lblProduct.Text = prd.Product

@@ -54,7 +54,7 @@ Public Class frmRollWealth
                     profRanks += 1
                 End If
 
-                iRoll = oRG.DiceFormula(1, 20, CInt(profRanks + iWealthBonusByRank), ModifierType.AdditionModifier)
+                iRoll = oRG.DiceFormula(1, 20, profRanks + iWealthBonusByRank, ModifierType.AdditionModifier)
 
                 If iRoll >= wealth Then
                     iStartingWealth += 1

@@ -166,12 +166,8 @@ Public Class RollGenerator
     End Function
 
     Function SimpleByteGenerator() As Byte
-        Dim bTemp As Byte
-
-        bTemp = GetRandom()
-
         'Return the result to the user
-        Return bTemp
+        Return GetRandom()
     End Function
 
 
