@@ -30,7 +30,7 @@ Public Class frmRollWealth
     End Sub
 
     Private Sub btnCalculateWealth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculateWealth.Click
-        Dim wealth, profRanks, iLevel, iRoll, iStartingWealth, iWealthBonusByRank As Integer
+        Dim wealth, profRanks, iLevel, iRoll, iStartingWealth, iWisdomBonus As Integer
 
         'sample output   Level	wealth	  prof	    roll         new wealth
         '                1           0       1         18             4
@@ -42,7 +42,7 @@ Public Class frmRollWealth
             profRanks = CInt(txtStartingRanksInProfession.Text)
             iRoll = 0
             ' The ability modifier is rounded down, so wisdom 13 gives 1, 15 gives 2, 9 gives -1.
-            iWealthBonusByRank = CInt(Math.Floor((CInt(txtWisdomScore.Text) - 10) / 2.0))
+            iWisdomBonus = CInt(Math.Floor((CInt(txtWisdomScore.Text) - 10) / 2.0))
 
             iLevel = CInt(txtStartingCharacterLevel.Text)
             lstWealthRoll.Items.Add(iLevel.ToString() + vbTab + wealth.ToString + vbTab + profRanks.ToString + vbTab + iRoll.ToString + vbTab + CStr(iStartingWealth))
@@ -54,7 +54,7 @@ Public Class frmRollWealth
                     profRanks += 1
                 End If
 
-                iRoll = oRG.DiceFormula(1, 20, profRanks + iWealthBonusByRank, ModifierType.AdditionModifier)
+                iRoll = oRG.DiceFormula(1, 20, profRanks + iWisdomBonus, ModifierType.AdditionModifier)
 
                 If iRoll >= wealth Then
                     iStartingWealth += 1
