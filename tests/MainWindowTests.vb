@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports RollGenerator.NET
 
-' Jobs 1 to 10: the main window, driven as a user drives it.
+' The main window, driven as a user drives it.
 Public Class MainWindowTests
     Private Shared Function Shown() As frmRollGenerator
         Dim frm As New frmRollGenerator

@@ -1,6 +1,6 @@
 Imports RollGenerator.NET
 
-' Jobs 11 to 14: the wealth dialog.
+' The wealth dialog.
 Public Class WealthTests
     Private Shared Function Shown() As frmRollWealth
         Dim frm As New frmRollWealth
